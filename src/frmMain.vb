@@ -278,7 +278,7 @@ Public Class frmMain
             For i = 0 To lstSave.Items.Count - 1
                 output2.WriteLine("<tr>")
                 ' Rows of 107 or more characters are read as timestamp in 78-106 and coordinates
-                ' from 108 on. Shorter rows hold only the timestamp after column 77.
+                ' from 107 on. Shorter rows hold only the timestamp after column 77.
                 If Len(lstSave.Items(i)) < 107 Then
                     strSSID = Mid(lstSave.Items(i), 1, 77)
                     strGPS = Mid(lstSave.Items(i), 78)
@@ -315,7 +315,7 @@ Public Class frmMain
                 Else
                     strSSID = Mid(lstSave.Items(i), 1, 77)
                     strGPS = Mid(lstSave.Items(i), 78, 29)
-                    strTemp = Mid(lstSave.Items(i), 108)
+                    strTemp = Mid(lstSave.Items(i), 107)
                     output.WriteLine(MakeDateSameSize(strGPS.Trim) & "    " + strSSID.TrimEnd() & "        " + strTemp.Trim)
                     strAuthentication = Mid(strSSID, 1, 26)
                     strPower = Mid(strSSID, 27, 21)
@@ -362,7 +362,7 @@ Public Class frmMain
         Try
             strSound1 = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Telvelia.com\Wifi Scanner\Sound", "Sound1", "Hand")
             strSound2 = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Telvelia.com\Wifi Scanner\Sound", "Sound2", "Exclamation")
-            strSound3 = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Telvelia.com\Wifi Scanner\Sound", "Sound3", "Asterick")
+            strSound3 = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Telvelia.com\Wifi Scanner\Sound", "Sound3", "Asterisk")
             strFound = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Telvelia.com\Wifi Scanner\Search", "Station", "None")
             strGPSport = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Telvelia.com\Wifi Scanner\GPS", "Port", "")
             strGPSbaud = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Telvelia.com\Wifi Scanner\GPS", "Baud", "9600")
