@@ -5,7 +5,6 @@ Public Class frmGPS
     Private strReceived As String = ""  '   Characters received after the last whole NMEA line
 
     Private Sub frmGPS_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        cboPort.Items.Clear()
         cboPort.Items.AddRange(SerialPort.GetPortNames())
         cboPort.Text = strGPSport
         cboBaud.Text = strGPSbaud
