@@ -89,8 +89,9 @@ Public Class frmGPS
     ' --- NMEA's (d)ddmm.mmmm to signed decimal degrees, written with a point for the map link
     Private Function MakeDegrees(ByVal strValue As String, ByVal blnNegative As Boolean) As String
         Dim dblValue As Double = Val(strValue)
-        Dim dblDegrees As Double = Int(dblValue / 100) + (dblValue - Int(dblValue / 100) * 100) / 60
+        Dim dblDegrees As Double = Int(dblValue / 100)
 
+        dblDegrees += (dblValue - dblDegrees * 100) / 60
         If blnNegative Then dblDegrees = -dblDegrees
         Return dblDegrees.ToString("0.######", CultureInfo.InvariantCulture)
     End Function
