@@ -13,9 +13,10 @@ Module Helpers
     Friend ReadOnly strFolder As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName
     Friend ReadOnly strDocuments As String = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
     Private ReadOnly strPlayed As String = Path.Combine(strFolder, "played.raw")
+    Private ReadOnly strNetworks As String = Path.Combine(strFolder, "networks.txt")
 
     Sub New()
-        Environment.SetEnvironmentVariable("WIFI_NETWORKS", Path.Combine(strFolder, "networks.txt"))
+        Environment.SetEnvironmentVariable("WIFI_NETWORKS", strNetworks)
         File.WriteAllText(Path.Combine(strFolder, "asound.conf"), "pcm.!default { type file; slave.pcm { type null }; file ""|cat >>" & strPlayed & """; format raw; truncate false }")
         Environment.SetEnvironmentVariable("ALSA_CONFIG_PATH", Path.Combine(strFolder, "asound.conf"))
     End Sub
@@ -23,9 +24,9 @@ Module Helpers
     ' --- One BSSID a line: "SSID|Authentication|Encryption|BSSID|Signal|Channel"; none at all: no wireless interface
     Friend Sub SetNetworks(ParamArray arrLine() As String)
         If arrLine.Length = 0 Then
-            File.Delete(Environment.GetEnvironmentVariable("WIFI_NETWORKS"))
+            File.Delete(strNetworks)
         Else
-            File.WriteAllLines(Environment.GetEnvironmentVariable("WIFI_NETWORKS"), arrLine.Select(Function(s) s.Replace("|", vbTab)))
+            File.WriteAllLines(strNetworks, arrLine.Select(Function(s) s.Replace("|", vbTab)))
         End If
     End Sub
 
