@@ -40,6 +40,9 @@ Module modGlobal
             Case "Question"
                 My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Question)
             Case Else
+                ' Mono reads the file on a worker thread, where a missing file ends the program: Load reads it
+                ' here first, so a missing file raises on the caller, whose Try shows the error
+                Call New System.Media.SoundPlayer(strSound).Load()
                 My.Computer.Audio.Play(strSound)
         End Select
     End Sub

@@ -59,6 +59,23 @@ Public Class MainFormTests
     End Sub
 
     <Fact>
+    Public Sub AWavFileThatIsGoneShowsTheErrorAndTheProgramGoesOn()
+        Registry.SetValue(strKey & "Sound", "Sound1", Path.Combine(strFolder, "gone.wav"))
+        SetNetworks(strHomeNet)
+        Try
+            Using frm As New frmMain
+                frm.Show()
+                Assert.Equal(1, frm.lstNetworks.Items.Count)
+                Assert.Contains("gone.wav", frm.lblError.Text)
+                Assert.True(frm.tmrWait.Enabled)
+                frm.Close()
+            End Using
+        Finally
+            Registry.SetValue(strKey & "Sound", "Sound1", "")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub NoNetworksShowsTheReasonAndWaitsForTmrWaitBeforeScanningAgain()
         SetNetworks()
         Using frm As New frmMain
