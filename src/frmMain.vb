@@ -100,9 +100,11 @@ Public Class frmMain
                 intStart = InStr(strInfo, "Signal")
                 If intStart > 0 Then
                     ' --- Let's pickup the Power
-                    strSignal = Mid(strInfo, 31)
+                    ' Five characters, as "90%  ", so that 100% and one-digit signals keep the later
+                    ' columns in place.
+                    strSignal = Mid(strInfo, 31).Trim.PadRight(5)
                     If blnGetGPSdata Then
-                        strTemp = strSSID & " " & strAuthentication & "      " & strSignal & "      " & strBSSID & "      " & Now() & "      " & strCoordinate1 & " " & strCoordinate2
+                        strTemp = strSSID & " " & strAuthentication & "      " & strSignal & "      " & strBSSID & "      " & MakeNowSameSize(Now()) & "      " & strCoordinate1 & " " & strCoordinate2
                     Else
                         strTemp = strSSID & " " & strAuthentication & "      " & strSignal & "      " & strBSSID & "      " & Now()
                     End If
@@ -132,6 +134,8 @@ Public Class frmMain
 
             blnWait = True
             tmrWait.Enabled = True
+        Finally
+            objProcess.Dispose()
         End Try
 
     End Sub
@@ -247,14 +251,14 @@ Public Class frmMain
 
     Private Sub SaveNetworksToFile()
         Dim i As Integer
-        Dim output As StreamWriter
+        Dim output As StreamWriter = Nothing
         Dim strSSID As String
         Dim strAuthentication As String
         Dim strMAC As String
         Dim strPower As String
         Dim strGPS As String
         Dim strTemp As String
-        Dim output2 As StreamWriter
+        Dim output2 As StreamWriter = Nothing
         Dim strCode As String
         Dim strDigit As String
         Dim blnKnownManufacturer As Boolean
@@ -278,7 +282,7 @@ Public Class frmMain
             For i = 0 To lstSave.Items.Count - 1
                 output2.WriteLine("<tr>")
                 ' Rows of 107 or more characters are read as timestamp in 78-106 and coordinates
-                ' from 107 on. Shorter rows hold only the timestamp after column 77.
+                ' from 108 on. Shorter rows hold only the timestamp after column 77.
                 If Len(lstSave.Items(i)) < 107 Then
                     strSSID = Mid(lstSave.Items(i), 1, 77)
                     strGPS = Mid(lstSave.Items(i), 78)
@@ -315,7 +319,7 @@ Public Class frmMain
                 Else
                     strSSID = Mid(lstSave.Items(i), 1, 77)
                     strGPS = Mid(lstSave.Items(i), 78, 29)
-                    strTemp = Mid(lstSave.Items(i), 107)
+                    strTemp = Mid(lstSave.Items(i), 108)
                     output.WriteLine(MakeDateSameSize(strGPS.Trim) & "    " + strSSID.TrimEnd() & "        " + strTemp.Trim)
                     strAuthentication = Mid(strSSID, 1, 26)
                     strPower = Mid(strSSID, 27, 21)
@@ -341,6 +345,10 @@ Public Class frmMain
             output2.Close()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Save To File")
+        Finally
+            ' After an error the writers are still open: closing them keeps the lines written.
+            If output IsNot Nothing Then output.Close()
+            If output2 IsNot Nothing Then output2.Close()
         End Try
     End Sub
 
@@ -393,7 +401,7 @@ Public Class frmMain
         blnWidthNormal = True
 
         GetWirelessInfo()
-        Timer1.Enabled = True       '---- Reach every so often 
+        If blnWait = False Then Timer1.Enabled = True       '---- Reach every so often 
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick

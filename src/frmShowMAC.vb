@@ -43,13 +43,16 @@ Public Class frmShowMAC
             TextBox1.SelectionLength = 0
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error")
+        Finally
+            objProcess.Dispose()
         End Try
 
     End Sub
     ''' <summary>
-    ''' Activated fires each time the form regains focus, so the list is re-read then.
+    ''' Load fires each time the dialog opens, so the list is re-read then, and not when the form
+    ''' regains focus during a lookup or after an error box.
     ''' </summary>
-    Private Sub frmShowMAC_Activated(sender As Object, e As EventArgs) Handles Me.Activated
+    Private Sub frmShowMAC_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         blnOkToExit = True
         lblRetrieve.Text = "Retrieving vendor"
         GetData()
@@ -96,14 +99,13 @@ Public Class frmShowMAC
         btnExit.Enabled = False
 
         strProcessedLookup = ""
-        strMACaddresses = Split(TextBox1.Text, vbNewLine)
+        strMACaddresses = Split(TextBox1.Text.TrimEnd(), vbNewLine)
         ' The tick handler increments before use, so the first lookup reads index 0.
         intMACpointer = -1
         intNumberOfMACs = strMACaddresses.Length
-        ' Every line in the box ends with vbNewLine, so Split leaves one trailing empty element.
-        ' Three addresses give 4 elements, and 4 - 2 = 2, the index of the last address rather
-        ' than a count.
-        intNumberOfMACs -= 2
+        ' Line breaks at the end are trimmed, so three addresses give 3 elements, and 3 - 1 = 2,
+        ' the index of the last address rather than a count.
+        intNumberOfMACs -= 1
         lblRetrieve.Visible = True
         WebBrowser1.Visible = True
         Timer1.Enabled = True

@@ -30,6 +30,8 @@ Public Class frmShowRawData
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Error")
+        Finally
+            Proc.Dispose()
         End Try
     End Sub
 

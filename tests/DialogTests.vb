@@ -57,6 +57,8 @@ Public Class DialogTests
             frm.Show()
             WhenOpen(Of frmShowMAC)(Sub(f) f.RetrieveMACVendorsToolStripMenuItem.PerformClick(), Function(f) f.TextBox1.Text <> "")
             WhenOpen(Of frmShowMAC)(Sub(f)
+                                        ' Switching to another window and back leaves the results
+                                        GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {EventArgs.Empty})
                                         strShown = f.TextBox1.Text
                                         blnEnabled = f.btnRefresh.Enabled And f.btnCopy.Enabled And f.btnExit.Enabled And f.VendorToolStripMenuItem.Enabled
                                         f.btnExit.PerformClick()

@@ -80,7 +80,6 @@ Public Class MainFormTests
         SetNetworks()
         Using frm As New frmMain
             frm.Show()
-            Tick(frm.Timer1)
             Assert.Equal("There is no wireless interface on the system.", frm.lblError.Text)
             Assert.False(frm.Timer1.Enabled)
             Assert.True(frm.tmrWait.Enabled)
@@ -121,7 +120,8 @@ Public Class MainFormTests
         Dim strLog As String = Path.Combine(strDocuments, "WiFi scanner.txt")
         Dim strReport As String = Path.Combine(strDocuments, "WiFi_scanner.htm")
         File.Delete(strLog)
-        SetNetworks(strHomeNet, strHotspot)
+        ' A full signal, 100%, is one character longer than the others
+        SetNetworks(strHomeNet.Replace("|90|", "|100|"), strHotspot)
         For intRun As Integer = 1 To 2
             Using frm As New frmMain
                 frm.Show()
@@ -182,8 +182,12 @@ Public Class MainFormTests
             Assert.True(blnGetGPSdata)
             Assert.Equal("Latitude: -48.1173", frmGPSopen.lblLatitude.Text)
 
+            ' A short date and time, as "15-12-26 20:00:13"
+            Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("fr-BE")
             SetNetworks(strCafe)
             Tick(frm.Timer1)
+            Threading.Thread.CurrentThread.CurrentCulture = culture
             Assert.EndsWith("      -48.1173 -11.516667", frm.lstNetworks.Items(0))
             frm.Close()
             Assert.False(blnGetGPSdata)
