@@ -35,7 +35,7 @@ Public Class DialogTests
         SetNetworks(strLab)
         Using frm As New frmMain
             frm.Show()
-            ' Activation reads the list first, and lets the form close
+            ' Opening the dialog reads the list first, and lets the form close
             WhenOpen(Of frmShowMAC)(Sub(f)
                                         SetNetworks(strOffice1, strOffice2)
                                         f.btnRefresh.PerformClick()
