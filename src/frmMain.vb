@@ -252,16 +252,16 @@ Public Class frmMain
     Private Sub SaveNetworksToFile()
         Dim i As Integer
         Dim output As StreamWriter = Nothing
+        Dim strNetwork As String
         Dim strSSID As String
+        Dim strSignal As String
         Dim strAuthentication As String
-        Dim strMAC As String
-        Dim strPower As String
-        Dim strGPS As String
-        Dim strTemp As String
+        Dim strTimestamp As String
+        Dim strPosition As String
         Dim output2 As StreamWriter = Nothing
-        Dim strCode As String
+        Dim strMAC As String
         Dim strDigit As String
-        Dim blnKnownManufacturer As Boolean
+        Dim blnLocallyAdministered As Boolean
 
         Try
             ' The text log grows across runs, while the HTML report is replaced each time.
@@ -284,53 +284,53 @@ Public Class frmMain
                 ' Rows of 107 or more characters are read as timestamp in 78-106 and coordinates
                 ' from 108 on. Shorter rows hold only the timestamp after column 77.
                 If Len(lstSave.Items(i)) < 107 Then
-                    strSSID = Mid(lstSave.Items(i), 1, 77)
-                    strGPS = Mid(lstSave.Items(i), 78)
-                    output.WriteLine(MakeDateSameSize(strGPS.Trim) & "    " + strSSID.TrimEnd())
+                    strNetwork = Mid(lstSave.Items(i), 1, 77)
+                    strTimestamp = Mid(lstSave.Items(i), 78)
+                    output.WriteLine(MakeDateSameSize(strTimestamp.Trim) & "    " + strNetwork.TrimEnd())
                     ' These fixed columns rely on the padding in GetWirelessInfo. A 25-character
                     ' SSID plus a space fills 1-26, and 15-character authentication plus six
                     ' spaces fills 27-47. Changing either width shifts every later slice.
-                    strAuthentication = Mid(strSSID, 1, 26)
-                    strPower = Mid(strSSID, 27, 21)
-                    strMAC = Mid(strSSID, 48, 11)
-                    strCode = Mid(strSSID, 59, 17)
-                    output2.WriteLine("<td>" & WebUtility.HtmlEncode(MakeDateSameSize(strGPS.Trim)) & "</td>")
+                    strSSID = Mid(strNetwork, 1, 26)
+                    strAuthentication = Mid(strNetwork, 27, 21)
+                    strSignal = Mid(strNetwork, 48, 11)
+                    strMAC = Mid(strNetwork, 59, 17)
+                    output2.WriteLine("<td>" & WebUtility.HtmlEncode(MakeDateSameSize(strTimestamp.Trim)) & "</td>")
+                    output2.WriteLine("<td>" & WebUtility.HtmlEncode(strSSID) & "</td>")
                     output2.WriteLine("<td>" & WebUtility.HtmlEncode(strAuthentication) & "</td>")
-                    output2.WriteLine("<td>" & WebUtility.HtmlEncode(strPower) & "</td>")
-                    output2.WriteLine("<td>" & WebUtility.HtmlEncode(strMAC) & "</td>")
+                    output2.WriteLine("<td>" & WebUtility.HtmlEncode(strSignal) & "</td>")
 
                     ' --- The second digit of the MAC address decides whether a vendor lookup link is written
-                    strDigit = Mid(strCode, 2, 1)
+                    strDigit = Mid(strMAC, 2, 1)
                     Select Case strDigit.ToUpper
                         Case "2", "3", "6", "7", "A", "B", "E", "F"
-                            blnKnownManufacturer = True
+                            blnLocallyAdministered = True
                         Case Else
-                            blnKnownManufacturer = False
+                            blnLocallyAdministered = False
                     End Select
-                    If blnKnownManufacturer = True Then
-                        output2.WriteLine("<td>" & WebUtility.HtmlEncode(strCode) & "</td>")
+                    If blnLocallyAdministered = True Then
+                        output2.WriteLine("<td>" & WebUtility.HtmlEncode(strMAC) & "</td>")
                     Else
-                        output2.WriteLine("<td><a href=""https://api.macvendors.com/" & WebUtility.HtmlEncode(strCode) & """ target=""_blank"">" & WebUtility.HtmlEncode(strCode) & "</a></td>")
+                        output2.WriteLine("<td><a href=""https://api.macvendors.com/" & WebUtility.HtmlEncode(strMAC) & """ target=""_blank"">" & WebUtility.HtmlEncode(strMAC) & "</a></td>")
                     End If
                     ' A blank cell keeps this row at the same column count as rows that end in a
                     ' map link.
                     output2.WriteLine("<td>" & " " & "</td>")
 
                 Else
-                    strSSID = Mid(lstSave.Items(i), 1, 77)
-                    strGPS = Mid(lstSave.Items(i), 78, 29)
-                    strTemp = Mid(lstSave.Items(i), 108)
-                    output.WriteLine(MakeDateSameSize(strGPS.Trim) & "    " + strSSID.TrimEnd() & "        " + strTemp.Trim)
-                    strAuthentication = Mid(strSSID, 1, 26)
-                    strPower = Mid(strSSID, 27, 21)
-                    strMAC = Mid(strSSID, 48, 11)
-                    strCode = Mid(strSSID, 59, 17)
-                    output2.WriteLine("<td>" & WebUtility.HtmlEncode(MakeDateSameSize(strGPS.Trim)) & "</td>")
+                    strNetwork = Mid(lstSave.Items(i), 1, 77)
+                    strTimestamp = Mid(lstSave.Items(i), 78, 29)
+                    strPosition = Mid(lstSave.Items(i), 108)
+                    output.WriteLine(MakeDateSameSize(strTimestamp.Trim) & "    " + strNetwork.TrimEnd() & "        " + strPosition.Trim)
+                    strSSID = Mid(strNetwork, 1, 26)
+                    strAuthentication = Mid(strNetwork, 27, 21)
+                    strSignal = Mid(strNetwork, 48, 11)
+                    strMAC = Mid(strNetwork, 59, 17)
+                    output2.WriteLine("<td>" & WebUtility.HtmlEncode(MakeDateSameSize(strTimestamp.Trim)) & "</td>")
+                    output2.WriteLine("<td>" & WebUtility.HtmlEncode(strSSID) & "</td>")
                     output2.WriteLine("<td>" & WebUtility.HtmlEncode(strAuthentication) & "</td>")
-                    output2.WriteLine("<td>" & WebUtility.HtmlEncode(strPower) & "</td>")
-                    output2.WriteLine("<td>" & WebUtility.HtmlEncode(strMAC) & "</td>")
-                    output2.WriteLine("<td><a href=""https://api.macvendors.com/" & WebUtility.HtmlEncode(strCode) & """>" & WebUtility.HtmlEncode(strCode) & "</a></td>")
-                    output2.WriteLine("<td><a href=""https://www.google.com/maps/place/" & WebUtility.HtmlEncode(strTemp.Trim) & """>" & WebUtility.HtmlEncode(strTemp.Trim) & "</a></td>")
+                    output2.WriteLine("<td>" & WebUtility.HtmlEncode(strSignal) & "</td>")
+                    output2.WriteLine("<td><a href=""https://api.macvendors.com/" & WebUtility.HtmlEncode(strMAC) & """>" & WebUtility.HtmlEncode(strMAC) & "</a></td>")
+                    output2.WriteLine("<td><a href=""https://www.google.com/maps/place/" & WebUtility.HtmlEncode(strPosition.Trim) & """>" & WebUtility.HtmlEncode(strPosition.Trim) & "</a></td>")
 
                 End If
                 output2.WriteLine("</tr>")
