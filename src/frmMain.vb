@@ -13,8 +13,6 @@ Public Class frmMain
     Private blnWidthNormal As Boolean
     ' -------------------------------------------------------------------------------------------------
     ' --------------------- Getting wireless networks and saving the ones no longer there -------------------------------------
-    ' -------------------------------------------------------------------------------------------------
-    ' --------------------- Getting wireless networks and saving the ones no longer there -------------------------------------
     Private Sub GetWirelessInfo()
         Dim intStart As Integer
         Dim intStart2 As Integer
