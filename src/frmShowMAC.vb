@@ -113,33 +113,33 @@ Public Class frmShowMAC
 
     Private Sub WebBrowser1_DocumentCompleted(sender As Object, e As WebBrowserDocumentCompletedEventArgs) Handles WebBrowser1.DocumentCompleted
         Dim Ptr As Integer
-        Dim blnGood As Integer
+        Dim intResult As Integer
         Dim strMessage As String
 
         blnOkToExit = True
 
         Dim theText As String = WebBrowser1.Document.Body.InnerText
-        blnGood = 1
+        intResult = 1
         strMessage = ""
 
         ' Check for error
         Ptr = InStr(theText, "404")
         If Ptr > 0 Then
-            blnGood = 2
+            intResult = 2
             strMessage = "not found"
         End If
         Ptr = InStr(theText, "Navigation to the webpage was canceled")
         If Ptr > 0 Then
-            blnGood = 3
+            intResult = 3
             strMessage = "unable to lookup"
         End If
         Ptr = InStr(theText, "This page can’t be displayed")
         If Ptr > 0 Then
-            blnGood = 4
+            intResult = 4
             strMessage = "unable to lookup"
         End If
         ' When no error text matched, the whole page body is taken as the vendor name.
-        If blnGood = 1 Then
+        If intResult = 1 Then
             strProcessedLookup = strProcessedLookup & strMACaddresses(intMACpointer) & "     " & theText & vbNewLine
         Else
             strProcessedLookup = strProcessedLookup & strMACaddresses(intMACpointer) & "     " & strMessage & vbNewLine
